@@ -246,7 +246,7 @@ Public Class AlnefenRomToolsGUI
         If CiaR.SelectedIndex > 0 Then
             Dim i = CiaR.SelectedIndex - 1
             CiaR.Items.Insert(i, CiaR.SelectedItem)
-            CiaR.Items.RemoveAt(CiaR.SelectedIndex)
+            CiaR.Items.RemoveAt(i + 2)
 
             CiaR.SelectedIndex = i
         End If
@@ -302,13 +302,17 @@ Public Class AlnefenRomToolsGUI
     End Sub
 
     Const login_url As String = "http://pastebin.com/api/api_login.php"
-    Const post_url As String = "http://pastebin.com/api/api_post.php"
+    ''' <summary>
+    ''' Paste service address, the appSettings entry post_url in the program's config file.
+    ''' </summary>
+    ReadOnly post_url As String = System.Configuration.ConfigurationManager.AppSettings("post_url")
     Const dev_key As String = "YOUR_PASTEBIN_DEV_KEY"
 
     Dim user_key As String = ""
     ''' <summary>
-    ''' Sends a form POST to pastebin's post endpoint. It returns the response body, which on
-    ''' success is the new paste's URL, or an empty string when the body contains "Bad API request".
+    ''' Sends a form POST to the paste service's post endpoint, post_url. It returns the response
+    ''' body, which on success is the new paste's URL, or an empty string when the body contains
+    ''' "Bad API request".
     ''' The paste body is the stringbuilder field, so sendlog must fill it first. Network errors
     ''' from UploadValues are not caught here and reach the caller.
     ''' </summary>
@@ -386,6 +390,7 @@ Public Class AlnefenRomToolsGUI
                 exefilex = Application.UserAppDataPath & "\ctrtool.exe"
             Else
                 ''''''''''''INTYPE HACTOOL'''''''''''
+                command = ""
                 If OpenDialog.SafeFileName.EndsWith(".nca") Then
                     ' The extension checks are case-sensitive, and since the extensions differ, at
                     ' most one of them matches.
@@ -538,6 +543,10 @@ Public Class AlnefenRomToolsGUI
             End If
             Me.Enabled = True
         End If
+    End Sub
+
+    Private Sub Button16_Click(sender As Object, e As EventArgs) Handles Button16.Click
+        MsgBox("Content lists the cxi and cfa files from the folder above that go into the cia, in the order they go in. Add each of them." & Environment.NewLine & Environment.NewLine & "An item's place in the list is its content index: " & partition0 & " first, then " & partition1 & ", then " & partition2 & "." & Environment.NewLine & Environment.NewLine & "Move up and Move down change that order. Rebuild! builds the cia in the folder.", MsgBoxStyle.Information)
     End Sub
 
     Private Sub AboutButton_Click(sender As Object, e As EventArgs) Handles AboutButton.Click

@@ -1,0 +1,45 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Opens the main form as the program does before each test, with a folder for the test's files,
+''' and closes it after.
+''' </summary>
+Public MustInherit Class FormTests
+    Implements IDisposable
+
+    Protected ReadOnly form As New DebugPaste.AlnefenRomToolsGUI()
+    ' One folder for all tests: the file dialog opens where it was last used, and a folder that is
+    ' gone by then makes it warn.
+    Protected ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "DebugPaste.Tests")
+
+    Sub New()
+        If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
+        IO.Directory.CreateDirectory(folder)
+        form.Show()
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        form.Close()
+    End Sub
+
+    ''' <summary>Writes a file of size bytes with magic at offset and returns its path.</summary>
+    Protected Function Sample(name As String, size As Integer, Optional offset As Integer = 0, Optional magic As String = "") As String
+        Dim data(size - 1) As Byte
+        Text.Encoding.ASCII.GetBytes(magic).CopyTo(data, offset)
+        IO.File.WriteAllBytes(IO.Path.Combine(folder, name), data)
+        Return IO.Path.Combine(folder, name)
+    End Function
+
+    ''' <summary>Sends a log from the given tab for the chosen file, with the answers to its later dialogs.</summary>
+    Protected Function SendLog(tab As TabPage, file As String, ParamArray answers As Action(Of Form)()) As List(Of String)
+        form.toptabs.SelectedTab = tab
+        Dim button = If(tab Is form.TabPage6, form.SendLogB, form.SendLogB2)
+        Return Answer(AddressOf button.PerformClick, {Type(file)}.Concat(answers).ToArray())
+    End Function
+
+    Protected ReadOnly Property Log As String
+        Get
+            Return DebugPaste.My.MyProject.Forms.LogWindow.LogText.Text
+        End Get
+    End Property
+End Class
