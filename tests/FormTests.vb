@@ -8,13 +8,13 @@ Public MustInherit Class FormTests
     Implements IDisposable
 
     Protected ReadOnly form As New DebugPaste.AlnefenRomToolsGUI()
-    ' One folder for all tests: the file dialog opens where it was last used, and a folder that is
-    ' gone by then makes it warn.
     Protected ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "DebugPaste.Tests")
 
     Sub New()
         If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
         IO.Directory.CreateDirectory(folder)
+        ' The file dialog opens in this folder, not wherever it was used last.
+        form.OpenDialog.InitialDirectory = folder
         form.Show()
     End Sub
 
