@@ -25,8 +25,8 @@ Public Class AlnefenRomToolsGUI
 
     ''' <summary>
     ''' True when any of makerom.exe, ctrtool.exe or hactool.exe sits beside the executable. Then no
-    ''' embedded copies are extracted at load, and Button13_Click runs makerom from the startup
-    ''' folder.
+    ''' embedded copies are extracted at load, and Button13_Click and sendlog run the tools from the
+    ''' startup folder.
     ''' </summary>
     Private UseExternalPathCia = False
     ''' <summary>
@@ -126,8 +126,8 @@ Public Class AlnefenRomToolsGUI
             ' The key is rebuilt from the item text and its position, the same form that Button10
             ' and RebuildIndex store.
             CxiCiaDatabase.Remove(CiaR.SelectedItem & ":" & CiaR.SelectedIndex & ":" & CiaR.SelectedIndex)
-            indextracker -= 1
             CiaR.Items.RemoveAt(CiaR.SelectedIndex)
+            indextracker -= 1
             RebuildIndex()
         Catch
             MsgBox("You need to select something first!", MsgBoxStyle.Exclamation)
@@ -190,7 +190,16 @@ Public Class AlnefenRomToolsGUI
                                      p.StartInfo.UseShellExecute = False
                                      p.StartInfo.RedirectStandardError = True
                                      Dim d = ""
-                                     p.Start()
+                                     Try
+                                         p.Start()
+                                     Catch ex As Exception
+                                         ' makerom fails to start when it is missing from the folder chosen at load.
+                                         Me.Invoke(Sub()
+                                                       MsgBox(ex.Message, MsgBoxStyle.Critical)
+                                                       Me.Enabled = True
+                                                   End Sub)
+                                         Exit Sub
+                                     End Try
                                      Try
                                          ' Only stderr is redirected. Its lines are joined without
                                          ' separators, so the message box shows all error text run
@@ -387,7 +396,7 @@ Public Class AlnefenRomToolsGUI
             If toptabs.SelectedTab.Text = "3DS Debug sending" Then
                 ' ctrtool receives only the quoted file path.
                 command = """" & OpenDialog.FileName & """"
-                exefilex = Application.UserAppDataPath & "\ctrtool.exe"
+                exefilex = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\ctrtool.exe"
             Else
                 ''''''''''''INTYPE HACTOOL'''''''''''
                 command = ""
@@ -432,7 +441,7 @@ Public Class AlnefenRomToolsGUI
 
                 ' Example: game.nsp gives --intype=pfs0 "...\game.nsp".
                 command = command + " " + Chr(34) + OpenDialog.FileName + Chr(34)
-                exefilex = Application.UserAppDataPath & "\hactool.exe"
+                exefilex = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\hactool.exe"
             End If
             Dim proc As New Process()
             proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
@@ -462,12 +471,14 @@ Public Class AlnefenRomToolsGUI
             ' once a non-Switch marker line appears.
             Dim finalerrstring As String = ""
             Dim finalerrint = 0
+            ' Stderr is read alongside stdout, so a tool that fills it cannot block.
+            Dim stderrtext = proc.StandardError.ReadToEndAsync()
             Try
                 For Each line As String In proc.StandardOutput.ReadToEnd.Split(CChar(vbLf))
                     ' After a marker line, later stdout lines still go into stringbuilder but no
                     ' longer into LogWindow.
                     If finalerrint = 0 Then
-                        If Not line.Contains("hactool (c) SciresM.") Or Not line.Contains("Invalid NCA header! Are keys correct?") Then
+                        If Not line.Contains("hactool (c) SciresM.") And Not line.Contains("Invalid NCA header! Are keys correct?") Then
                             LogWindow.LogAdd(line & Environment.NewLine)
                         End If
                     End If
@@ -494,8 +505,7 @@ Public Class AlnefenRomToolsGUI
             Catch
             End Try
             Try
-                ' Stderr is read only after stdout has reached end of stream.
-                For Each line As String In proc.StandardError.ReadToEnd.Split(CChar(vbLf))
+                For Each line As String In stderrtext.Result.Split(CChar(vbLf))
                     LogWindow.LogAdd(line & Environment.NewLine)
                     stringbuilder += line & Environment.NewLine
                     If line.StartsWith("error:") Then
@@ -528,7 +538,14 @@ Public Class AlnefenRomToolsGUI
                 ' The pastebin URL prefix is stripped, leaving only the ID. A rejected upload
                 ' makes Post return "", so logid is empty and the label shows "Log ID: " with
                 ' nothing after it.
-                logid = Post(stringbuilder, "DebugPasteLog-" & Date.Now.ToString("yyyy/MM/dd HH:mm:ss"), "text").Replace("https://pastebin.com/", "").Replace("http://pastebin.com/", "")
+                Try
+                    logid = Post(stringbuilder, "DebugPasteLog-" & Date.Now.ToString("yyyy/MM/dd HH:mm:ss"), "text").Replace("https://pastebin.com/", "").Replace("http://pastebin.com/", "")
+                Catch ex As WebException
+                    ' The service could not be reached, so there is no Log ID to show.
+                    MsgBox("Error sending log to Alnefen! " & ex.Message, MsgBoxStyle.Critical)
+                    Me.Enabled = True
+                    Exit Sub
+                End Try
                 If toptabs.SelectedTab.Text = "3DS Debug sending" Then
                     copy1.Show()
                     Label2.Text = Label2.Text & Environment.NewLine & Environment.NewLine & "Log ID: " + logid

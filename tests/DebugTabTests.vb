@@ -59,7 +59,7 @@ Public Class DebugTabTests
     <Fact>
     Sub SwitchNcaHeaderFailureAddsNotASwitchFile()
         Dim messages = SendLog(form.TabPage1, Sample("bad.nca", &H400), Cancel)
-        Assert.Contains("Invalid NCA header! Are keys correct?" & Environment.NewLine & "Not a switch file.", Log)
+        Assert.StartsWith("Not a switch file.", Log)
         Assert.Equal({"Send log to Alnefen?"}, messages)
     End Sub
 End Class

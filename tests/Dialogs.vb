@@ -23,14 +23,18 @@ Module Dialogs
                 If pending.Count > 0 Then pending.Dequeue()(dialog) Else dialog.DialogResult = DialogResult.Cancel
             End Sub
         timer.Start()
-        action()
-        ' Rebuild! answers from a background task: wait for its message too.
-        Dim deadline = Now.AddSeconds(30)
-        While pending.Count > 0 AndAlso Now < deadline
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        End While
-        timer.Stop()
+        Try
+            action()
+            ' Rebuild! answers from a background task: wait for its message too.
+            Dim deadline = Now.AddSeconds(30)
+            While pending.Count > 0 AndAlso Now < deadline
+                Application.DoEvents()
+                Threading.Thread.Sleep(20)
+            End While
+        Finally
+            ' An action that throws leaves no timer to answer the next test's dialogs.
+            timer.Stop()
+        End Try
         Return messages
     End Function
 

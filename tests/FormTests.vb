@@ -9,8 +9,14 @@ Public MustInherit Class FormTests
 
     Protected ReadOnly form As New DebugPaste.AlnefenRomToolsGUI()
     Protected ReadOnly folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "DebugPaste.Tests")
+    ReadOnly besideProgram As String()
 
-    Sub New()
+    ''' <summary>Writes the named tools beside the program (the test host) before it starts.</summary>
+    Sub New(ParamArray besideProgram As String())
+        Me.besideProgram = besideProgram
+        For Each tool In besideProgram
+            IO.File.WriteAllBytes(IO.Path.Combine(Application.StartupPath, tool), DebugPaste.My.Resources.ctrtool)
+        Next
         If IO.Directory.Exists(folder) Then IO.Directory.Delete(folder, True)
         IO.Directory.CreateDirectory(folder)
         ' The file dialog opens in this folder, not wherever it was used last.
@@ -20,6 +26,9 @@ Public MustInherit Class FormTests
 
     Sub Dispose() Implements IDisposable.Dispose
         form.Close()
+        For Each tool In besideProgram
+            IO.File.Delete(IO.Path.Combine(Application.StartupPath, tool))
+        Next
     End Sub
 
     ''' <summary>Writes a file of size bytes with magic at offset and returns its path.</summary>

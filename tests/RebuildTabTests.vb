@@ -46,8 +46,10 @@ Public Class RebuildTabTests
 
     <Fact>
     Sub RemoveNeedsASelectionAndRenumbers()
-        AddAll("game.cxi", "manual.cfa", "dlpchild.cfa")
+        AddAll("game.cxi", "manual.cfa")
         Assert.Equal({"You need to select something first!"}, Answer(AddressOf form.Button11.PerformClick))
+        AddAll("dlpchild.cfa")
+        Assert.Equal({"game.cxi:0:0", "manual.cfa:1:1", "dlpchild.cfa:2:2"}, Contents)
         form.CiaR.SelectedIndex = 0
         form.Button11.PerformClick()
         Assert.Equal({"manual.cfa:0:0", "dlpchild.cfa:1:1"}, Contents)

@@ -65,6 +65,15 @@ Public Class SendLogTests
     End Sub
 
     <Fact>
+    Sub UnreachableServiceShowsTheErrorAndReenablesTheForm()
+        GetType(DebugPaste.AlnefenRomToolsGUI).GetField("post_url", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(form, "http://localhost:1/api/api_post.php")
+        Dim messages = SendLog(form.TabPage6, Sample("game.3ds", &H400, &H100, "NCSD"), Ok, Ok)
+        Assert.StartsWith("Error sending log to Alnefen!", messages.Last())
+        Assert.True(form.Enabled)
+        Assert.False(form.copy1.Visible)
+    End Sub
+
+    <Fact>
     Sub PostWithNoLogIsRefused()
         Dim response = ""
         Assert.Equal({"Error sending log to Alnefen!"}, Answer(Sub() response = form.Post("", "DebugPasteLog", "text")))
