@@ -39,6 +39,20 @@ Public MustInherit Class FormTests
         Return IO.Path.Combine(folder, name)
     End Function
 
+    ''' <summary>Adds a content file by name on the rebuild tab, with the answer to Add's input box.</summary>
+    Protected Function Add(name As String) As List(Of String)
+        Return Answer(AddressOf form.Button10.PerformClick, Type(name))
+    End Function
+
+    ''' <summary>Sets the rebuild tab's folder to the test folder and adds each file, written there first.</summary>
+    Protected Sub AddAll(ParamArray names As String())
+        form.TextBox7.Text = folder
+        For Each name In names
+            Sample(name, 4, 0, name.Substring(0, 4))
+            Add(name)
+        Next
+    End Sub
+
     ''' <summary>Sends a log from the given tab for the chosen file, with the answers to its later dialogs.</summary>
     Protected Function SendLog(tab As TabPage, file As String, ParamArray answers As Action(Of Form)()) As List(Of String)
         form.toptabs.SelectedTab = tab

@@ -14,18 +14,6 @@ Public Class RebuildTabTests
         End Get
     End Property
 
-    Function Add(name As String) As List(Of String)
-        Return Answer(AddressOf form.Button10.PerformClick, Type(name))
-    End Function
-
-    Sub AddAll(ParamArray names As String())
-        form.TextBox7.Text = folder
-        For Each name In names
-            Sample(name, 4, 0, name.Substring(0, 4))
-            Add(name)
-        Next
-    End Sub
-
     <Fact>
     Sub BrowseSetsTheFolder()
         form.FolderBrowserDialog1.SelectedPath = folder

@@ -18,9 +18,7 @@ Public Class ToolsBesideTheProgramTests
     <Fact>
     Sub RebuildWithoutMakeromShowsTheStartFailure()
         form.toptabs.SelectedTab = form.TabPage5
-        form.TextBox7.Text = folder
-        Sample("game.cxi", 4)
-        Answer(AddressOf form.Button10.PerformClick, Type("game.cxi"))
+        AddAll("game.cxi")
         Assert.Contains("makerom", Assert.Single(Answer(AddressOf form.Button13.PerformClick, Ok)))
         Assert.True(form.Enabled)
     End Sub
