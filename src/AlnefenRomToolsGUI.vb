@@ -40,9 +40,9 @@ Public Class AlnefenRomToolsGUI
     Private indextracker As Integer = 0
 
     ''' <summary>
-    ''' Holds the text of the last inspection run as a String. Post uploads this field.
+    ''' Holds the text of the last inspection run. Post uploads this field.
     ''' </summary>
-    Dim stringbuilder = ""
+    Dim logtext = ""
     ''' <summary>
     ''' Paste ID left after the pastebin URL prefix is stripped. The copy buttons read it.
     ''' </summary>
@@ -322,14 +322,14 @@ Public Class AlnefenRomToolsGUI
     ''' Sends a form POST to the paste service's post endpoint, post_url. It returns the response
     ''' body, which on success is the new paste's URL, or an empty string when the body contains
     ''' "Bad API request".
-    ''' The paste body is the stringbuilder field, so sendlog must fill it first. Network errors
+    ''' The paste body is the logtext field, so sendlog must fill it first. Network errors
     ''' from UploadValues are not caught here and reach the caller.
     ''' </summary>
     Public Function Post(ByVal paste_code As String, ByVal paste_name As String, ByVal paste_format As String) As String
         Dim PostData As New Collections.Specialized.NameValueCollection
         PostData.Add("api_dev_key", dev_key)
         PostData.Add("api_option", "paste")
-        PostData.Add("api_paste_code", stringbuilder)
+        PostData.Add("api_paste_code", logtext)
         PostData.Add("api_paste_name", paste_name)
         PostData.Add("api_paste_format", "text") 'Incase we want the paste to be formatted so it looks nice...
         PostData.Add("api_paste_private", "1") 'If its a private paste either 0 for public or 1 for unlisted uses the same value as the above
@@ -362,11 +362,11 @@ Public Class AlnefenRomToolsGUI
 
     ''' <summary>
     ''' Resets the current tab, asks for a file, and runs ctrtool for 3DS or hactool for Switch on
-    ''' it. Output is echoed to LogWindow while it is collected in stringbuilder. A run stops on
+    ''' it. Output is echoed to LogWindow while it is collected in logtext. A run stops on
     ''' tool errors; otherwise the user is offered an upload and shown the returned ID.
     ''' </summary>
     Sub sendlog()
-        stringbuilder = ""
+        logtext = ""
 
         ' The branch depends on the exact caption text. Any other caption takes the Switch path.
         If toptabs.SelectedTab.Text = "3DS Debug sending" Then
@@ -475,7 +475,7 @@ Public Class AlnefenRomToolsGUI
             Dim stderrtext = proc.StandardError.ReadToEndAsync()
             Try
                 For Each line As String In proc.StandardOutput.ReadToEnd.Split(CChar(vbLf))
-                    ' After a marker line, later stdout lines still go into stringbuilder but no
+                    ' After a marker line, later stdout lines still go into logtext but no
                     ' longer into LogWindow.
                     If finalerrint = 0 Then
                         If Not line.Contains("hactool (c) SciresM.") And Not line.Contains("Invalid NCA header! Are keys correct?") Then
@@ -486,19 +486,19 @@ Public Class AlnefenRomToolsGUI
                     ' Blank stdout lines are left out of the uploaded text, but the stderr loop
                     ' below keeps its blank lines.
                     If Not line = "" Then
-                        stringbuilder += line & Environment.NewLine
+                        logtext += line & Environment.NewLine
                     End If
 
                     ' Either marker string, the tool's banner or the NCA key failure, adds a "Not
                     ' a switch file." line to both the log and the upload text.
                     If line.Contains("hactool (c) SciresM.") Then
                         LogWindow.LogAdd("Not a switch file." & Environment.NewLine)
-                        stringbuilder += "Not a switch file." & Environment.NewLine
+                        logtext += "Not a switch file." & Environment.NewLine
                         finalerrint = 1
                     End If
                     If line.Contains("Invalid NCA header! Are keys correct?") Then
                         LogWindow.LogAdd("Not a switch file." & Environment.NewLine)
-                        stringbuilder += "Not a switch file." & Environment.NewLine
+                        logtext += "Not a switch file." & Environment.NewLine
                         finalerrint = 1
                     End If
                 Next
@@ -507,7 +507,7 @@ Public Class AlnefenRomToolsGUI
             Try
                 For Each line As String In stderrtext.Result.Split(CChar(vbLf))
                     LogWindow.LogAdd(line & Environment.NewLine)
-                    stringbuilder += line & Environment.NewLine
+                    logtext += line & Environment.NewLine
                     If line.StartsWith("error:") Then
                         finalerrstring = finalerrstring + line
                     End If
@@ -539,7 +539,7 @@ Public Class AlnefenRomToolsGUI
                 ' makes Post return "", so logid is empty and the label shows "Log ID: " with
                 ' nothing after it.
                 Try
-                    logid = Post(stringbuilder, "DebugPasteLog-" & Date.Now.ToString("yyyy/MM/dd HH:mm:ss"), "text").Replace("https://pastebin.com/", "").Replace("http://pastebin.com/", "")
+                    logid = Post(logtext, "DebugPasteLog-" & Date.Now.ToString("yyyy/MM/dd HH:mm:ss"), "text").Replace("https://pastebin.com/", "").Replace("http://pastebin.com/", "")
                 Catch ex As WebException
                     ' The service could not be reached, so there is no Log ID to show.
                     MsgBox("Error sending log to Alnefen! " & ex.Message, MsgBoxStyle.Critical)
