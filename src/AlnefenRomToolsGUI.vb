@@ -162,8 +162,8 @@ Public Class AlnefenRomToolsGUI
         ' Example: example.cia with entries game.cxi:0:0 and manual.cfa:1:1 gives: -f cia -o
         ' "example.cia" -target p -ignoresign -content "game.cxi:0:0" -content "manual.cfa:1:1".
         command = "-f cia -o """ & TextBox8.Text.Replace("""", "") & """ -target p -ignoresign"
-        For Each bbc In CxiCiaDatabase
-            command = command & " -content """ & bbc & """"
+        For Each entry In CxiCiaDatabase
+            command = command & " -content """ & entry & """"
         Next
         LogWindow.Clear()
         ' The form stays disabled until the task's Invoke callback re-enables it, so the list
@@ -189,7 +189,7 @@ Public Class AlnefenRomToolsGUI
 
                                      p.StartInfo.UseShellExecute = False
                                      p.StartInfo.RedirectStandardError = True
-                                     Dim d = ""
+                                     Dim errortext = ""
                                      Try
                                          p.Start()
                                      Catch ex As Exception
@@ -205,7 +205,7 @@ Public Class AlnefenRomToolsGUI
                                          ' separators, so the message box shows all error text run
                                          ' together.
                                          For Each line As String In p.StandardError.ReadToEnd.Split(CChar(vbLf))
-                                             d = d & line
+                                             errortext = errortext & line
 
                                          Next
                                      Catch
@@ -216,8 +216,8 @@ Public Class AlnefenRomToolsGUI
                                      ' stream counts as success. Invoke moves the message box and
                                      ' the Enabled change back to the UI thread.
                                      Me.Invoke(Sub()
-                                                   If Not String.IsNullOrEmpty(d) Then
-                                                       MsgBox(d, MsgBoxStyle.Critical)
+                                                   If Not String.IsNullOrEmpty(errortext) Then
+                                                       MsgBox(errortext, MsgBoxStyle.Critical)
                                                        Me.Enabled = True
                                                    Else
                                                        MsgBox("Done!")
@@ -236,11 +236,11 @@ Public Class AlnefenRomToolsGUI
     ''' </summary>
     Sub RebuildIndex()
         indextracker = 0
-        For Each tr In CxiCiaDatabase.ToList
-            CxiCiaDatabase.Remove(tr)
+        For Each entry In CxiCiaDatabase.ToList
+            CxiCiaDatabase.Remove(entry)
         Next
-        For Each st In CiaR.Items
-            CxiCiaDatabase.Add(st & ":" & indextracker & ":" & indextracker)
+        For Each item In CiaR.Items
+            CxiCiaDatabase.Add(item & ":" & indextracker & ":" & indextracker)
             indextracker += 1
         Next
     End Sub
@@ -290,7 +290,7 @@ Public Class AlnefenRomToolsGUI
         For Each file In IO.Directory.GetFiles(Application.UserAppDataPath, "*.*", IO.SearchOption.TopDirectoryOnly)
             Try
                 IO.File.Delete(file)
-            Catch extf As Exception
+            Catch ex As Exception
 
             End Try
         Next
@@ -392,11 +392,11 @@ Public Class AlnefenRomToolsGUI
             LogWindow.Clear()
             Me.Enabled = False
             LogWindow.Show()
-            Dim exefilex = "Error"
+            Dim toolpath = "Error"
             If toptabs.SelectedTab.Text = "3DS Debug sending" Then
                 ' ctrtool receives only the quoted file path.
                 command = """" & OpenDialog.FileName & """"
-                exefilex = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\ctrtool.exe"
+                toolpath = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\ctrtool.exe"
             Else
                 ''''''''''''INTYPE HACTOOL'''''''''''
                 command = ""
@@ -441,11 +441,11 @@ Public Class AlnefenRomToolsGUI
 
                 ' Example: game.nsp gives --intype=pfs0 "...\game.nsp".
                 command = command + " " + Chr(34) + OpenDialog.FileName + Chr(34)
-                exefilex = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\hactool.exe"
+                toolpath = If(UseExternalPathCia, Application.StartupPath, Application.UserAppDataPath) & "\hactool.exe"
             End If
             Dim proc As New Process()
             proc.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            proc.StartInfo.FileName = exefilex
+            proc.StartInfo.FileName = toolpath
             proc.StartInfo.Arguments = command
             ' UseShellExecute must be False for stream redirection to work, and it starts the exe
             ' directly.
