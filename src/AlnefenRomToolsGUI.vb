@@ -306,7 +306,7 @@ Public Class AlnefenRomToolsGUI
     ''' Both send buttons share this handler. sendlog picks the 3DS or Switch behaviour from the
     ''' selected tab's caption.
     ''' </summary>
-    Private Sub Button28_Click(sender As Object, e As EventArgs) Handles SendLogB.Click, SendLogB2.Click
+    Private Sub SendLogB_Click(sender As Object, e As EventArgs) Handles SendLogB.Click, SendLogB2.Click
         sendlog()
     End Sub
 
@@ -352,7 +352,7 @@ Public Class AlnefenRomToolsGUI
     ''' Copies the last log ID. Clipboard.SetText rejects an empty string, so the empty case clears
     ''' the clipboard instead.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles copy1.Click, copy2.Click
+    Private Sub copy1_Click(sender As Object, e As EventArgs) Handles copy1.Click, copy2.Click
         If logid <> String.Empty Then
             Clipboard.SetText(logid)
             Exit Sub
